@@ -1,0 +1,59 @@
+Imports System.ComponentModel
+Imports System.IO
+
+Public NotInheritable Class About
+
+    Private Sub AboutBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Set the title of the form.
+        Dim applicationTitle As String
+        ' Falls back to the assembly name when no Title attribute is set.
+        If My.Application.Info.Title <> "" Then
+            applicationTitle = My.Application.Info.Title
+        Else
+            applicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+        End If
+        Me.Text = String.Format("About {0}", applicationTitle)
+        ' Initialize all of the text displayed on the About Box.
+        Me.lblProductName.Text = My.Application.Info.ProductName
+        Me.lblVersion.Text = "Version (" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & ")"
+        Me.lblCopyright.Text = My.Application.Info.Copyright
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub pbxPayPal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbxPayPal.Click
+
+        Dim fileName As String = "http://www.sample-site.example"
+
+        ' Any Win32Exception from the launch is shown in a message box instead of escaping the
+        ' click handler.
+        Try
+            ' Get registry key... to retrieve .htm handler default program
+            Dim sDefault As String = CStr(My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\htmlfile\shell\open\command", "", "none"))
+
+            ' Strip Quotes...
+            sDefault = Replace(sDefault, """", "")
+
+            ' Remove IE "-nohome" flag...
+            If InStr(sDefault, "iexplore") Then sDefault = Replace(sDefault, "-nohome", "")
+
+            ' Trim trailing spaces...
+            sDefault = Trim(sDefault)
+
+            ' The cleaned command text is run as the program and the page address is its only
+            ' argument. If the registry key is absent, "none" is what gets started.
+            Dim lPInfo As New ProcessStartInfo(sDefault)
+            lPInfo.Arguments = fileName
+            Process.Start(lPInfo)
+
+        Catch WinEx As Win32Exception When WinEx.ErrorCode = &H80004005
+            MessageBox.Show(WinEx.Message)
+        Catch WinEx As Win32Exception
+
+            MessageBox.Show(WinEx.Message)
+        End Try
+    End Sub
+
+End Class
