@@ -552,7 +552,7 @@ Public Class ServerTester
                 pingMonth = "0" & pingMonth
             End If
 
-            pingDay = Day(Now())
+            pingDay = DateAndTime.Day(Now())
             If Len(pingDay) = 1 Then
                 pingDay = "0" & pingDay
             End If
