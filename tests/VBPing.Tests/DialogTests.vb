@@ -1,4 +1,8 @@
+Imports Microsoft.Win32
+
 Public Class DialogTests
+
+    Private Const BrowserKey As String = "HKEY_CLASSES_ROOT\htmlfile\shell\open\command"
 
     <Fact>
     Public Sub Options_OkWritesAllNineLines_AppliesTimer_RebuildsRowsForANewList()
@@ -57,6 +61,44 @@ Public Class DialogTests
                 Assert.Equal(20000, main.tmrPing.Interval)
                 Assert.Equal("localhost", main.pnlDestination.Controls(0).Text)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub About_ShowsProductAndVersion_LogoStartsTheRegisteredBrowser()
+        Dim outputFolder = Path.GetDirectoryName(New Uri(GetType(DialogTests).Assembly.CodeBase).LocalPath)
+        Dim stub = Path.GetFullPath(Path.Combine(outputFolder, "..", "..", "..", "..", "..", "stubs", "browser"))
+        Dim opened = Path.Combine(outputFolder, "opened.txt")
+        File.Delete(opened)
+        Environment.SetEnvironmentVariable("STUB_BROWSER_LOG", opened)
+        Dim previous = Registry.GetValue(BrowserKey, "", Nothing)
+        Registry.SetValue(BrowserKey, "", """" & stub & """")
+        Try
+            Reset("localhost")
+            OnForm(
+                Sub(main)
+                    Modal(Sub() main.AboutToolStripMenuItem.PerformClick(),
+                        Sub()
+                            Dim about = Global.VBPing.My.MyProject.Forms.About
+                            Assert.Equal("Server Tester", about.lblProductName.Text)
+                            Assert.Matches("^Version \(\d+\.\d+\)$", about.lblVersion.Text)
+                            Assert.NotEqual("", about.RichTextBox1.Text)
+                            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                .Invoke(about.pbxPayPal, {EventArgs.Empty})
+                            about.OKButton.PerformClick()
+                        End Sub)
+                End Sub)
+            Dim stopAt = DateTime.Now.AddSeconds(5)
+            Do Until File.Exists(opened) OrElse DateTime.Now > stopAt
+                Threading.Thread.Sleep(100)
+            Loop
+            Assert.Equal("http://www.sample-site.example", File.ReadAllText(opened).Trim())
+        Finally
+            If previous Is Nothing Then
+                Registry.ClassesRoot.DeleteSubKeyTree("htmlfile", False)
+            Else
+                Registry.SetValue(BrowserKey, "", previous)
+            End If
+        End Try
     End Sub
 
 End Class

@@ -96,6 +96,58 @@ Public Class ServerTesterTests
     End Sub
 
     <Fact>
+    Public Sub MailAlert_RedRowSendsOneMailThroughTheConfiguredServer()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim received As New Text.StringBuilder()
+        Dim server As New Process With {.StartInfo = New ProcessStartInfo("/usr/bin/python3", "-u -m aiosmtpd -n -l 127.0.0.1:" & port) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler server.OutputDataReceived,
+            Sub(s, e)
+                SyncLock received
+                    received.AppendLine(e.Data)
+                End SyncLock
+            End Sub
+        server.Start()
+        server.BeginOutputReadLine()
+        Try
+            Dim stopAt = DateTime.Now.AddSeconds(10)
+            Do Until DateTime.Now > stopAt
+                Try
+                    Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                    End Using
+                    Exit Do
+                Catch ex As Net.Sockets.SocketException
+                    Threading.Thread.Sleep(100)
+                End Try
+            Loop
+            Reset("no-such-host.invalid", mail:="yes", port:=port.ToString())
+            OnForm(
+                Sub(main)
+                    For round = 1 To 4
+                        main.btnPing.PerformClick()
+                    Next
+                End Sub)
+            stopAt = DateTime.Now.AddSeconds(10)
+            Do Until received.ToString().Contains("END MESSAGE") OrElse DateTime.Now > stopAt
+                Threading.Thread.Sleep(100)
+            Loop
+        Finally
+            server.Kill()
+        End Try
+        Dim mail = received.ToString()
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(mail, "MESSAGE FOLLOWS").Count)
+        Assert.Contains("Subject: Server Down!", mail)
+        Assert.Contains("To: ops@example.com", mail)
+        Assert.Contains("Importance: high", mail)
+        Assert.Contains("Warning, server(s) ""no-such-host.invalid"" are down!", mail)
+        Assert.Contains("text/plain", mail)
+        Assert.Contains("text/html", mail)
+    End Sub
+
+    <Fact>
     Public Sub Timer_StartCountsDownAndPings_StopHalts()
         Reset("localhost", interval:="2")
         OnForm(
