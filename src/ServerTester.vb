@@ -143,6 +143,7 @@ Public Class ServerTester
                     txtDestination.Text = arrayServers(i)
                 End If
                 txtDestination.Name = "txtDestination" & i
+                AddHandler txtDestination.KeyDown, AddressOf txtDestination1_KeyDown
                 txtDestination.TabIndex = intTabIndex
                 intTabIndex = intTabIndex + 1
 

@@ -189,6 +189,19 @@ Public Class ServerTesterTests
     End Sub
 
     <Fact>
+    Public Sub EnterInAServersBox_Pings()
+        Reset("localhost")
+        OnForm(
+            Sub(main)
+                Dim box = main.pnlDestination.Controls(0)
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(box, {New KeyEventArgs(Keys.Enter)})
+                Assert.Equal("127.0.0.1", main.pnlAddress.Controls(0).Text)
+                Assert.Contains(TodaysLog(), Function(l) l.EndsWith(" localhost 127.0.0.1 " & main.pnlRoundtripTime.Controls(0).Text & " Ok"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Exit_EndsTheProgram()
         Reset("localhost")
         OnForm(
