@@ -44,8 +44,9 @@ Friend Module Harness
                 End Try
             End Sub)
         ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
         ui.Start()
-        ui.Join()
+        If Not ui.Join(60000) Then Throw New TimeoutException("The form still runs after a minute: a message box may wait.")
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
