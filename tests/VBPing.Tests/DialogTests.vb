@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class DialogTests
 
     Private Const BrowserKey As String = "HKEY_CLASSES_ROOT\htmlfile\shell\open\command"
@@ -41,7 +39,6 @@ Public Class DialogTests
     <Fact>
     Public Sub Options_OkWithTheSameListKeepsRows_CancelChangesNothing()
         Reset("localhost")
-        Dim before = File.ReadAllText(ConfigPath)
         OnForm(
             Sub(main)
                 main.pnlStatus.Controls(0).Text = "2"

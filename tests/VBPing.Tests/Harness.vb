@@ -1,6 +1,3 @@
-Imports System.Runtime.ExceptionServices
-Imports System.Threading
-
 ''' <summary>
 ''' Starts the main form as the program does, each test on a thread of its own, so the My.Forms
 ''' default instances, which are kept per thread, start fresh. settings/ and logs/ beside the
