@@ -84,10 +84,7 @@ Public Class DialogTests
                             about.OKButton.PerformClick()
                         End Sub)
                 End Sub)
-            Dim stopAt = DateTime.Now.AddSeconds(5)
-            Do Until File.Exists(opened) OrElse DateTime.Now > stopAt
-                Threading.Thread.Sleep(100)
-            Loop
+            WaitUntil(Function() File.Exists(opened), 5)
             Assert.Equal("http://www.sample-site.example", File.ReadAllText(opened).Trim())
         Finally
             If previous Is Nothing Then

@@ -56,6 +56,14 @@ Friend Module Harness
         Loop
     End Sub
 
+    ''' <summary>Polls the condition every 100 ms until it holds or the seconds are up.</summary>
+    Friend Sub WaitUntil(condition As Func(Of Boolean), seconds As Integer)
+        Dim stopAt = DateTime.Now.AddSeconds(seconds)
+        Do Until condition() OrElse DateTime.Now > stopAt
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
     ''' <summary>
     ''' Calls open, which shows a modal dialog, and runs the step once the dialog is up; what the
     ''' step throws is thrown again after the dialog has closed.

@@ -113,16 +113,15 @@ Public Class ServerTesterTests
         server.Start()
         server.BeginOutputReadLine()
         Try
-            Dim stopAt = DateTime.Now.AddSeconds(10)
-            Do Until DateTime.Now > stopAt
-                Try
-                    Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
-                    End Using
-                    Exit Do
-                Catch ex As Net.Sockets.SocketException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Loop
+            WaitUntil(Function()
+                          Try
+                              Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                              End Using
+                              Return True
+                          Catch ex As Net.Sockets.SocketException
+                              Return False
+                          End Try
+                      End Function, 10)
             Reset("no-such-host.invalid", mail:="yes", port:=port.ToString())
             OnForm(
                 Sub(main)
@@ -130,10 +129,7 @@ Public Class ServerTesterTests
                         main.btnPing.PerformClick()
                     Next
                 End Sub)
-            stopAt = DateTime.Now.AddSeconds(10)
-            Do Until received.ToString().Contains("END MESSAGE") OrElse DateTime.Now > stopAt
-                Threading.Thread.Sleep(100)
-            Loop
+            WaitUntil(Function() received.ToString().Contains("END MESSAGE"), 10)
         Finally
             server.Kill()
         End Try
