@@ -31,21 +31,30 @@ Public NotInheritable Class About
         ' click handler.
         Try
             ' Get registry key... to retrieve .htm handler default program
-            Dim sDefault As String = CStr(My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\htmlfile\shell\open\command", "", "none"))
+            Dim sDefault As String = CStr(If(My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\htmlfile\shell\open\command", "", "none"), "none"))
+
+            ' A quoted program path ends at its closing quote, and what follows are its arguments,
+            ' where %1 stands for the page. Without %1 the page is added at their end.
+            Dim sArgs As String = fileName
+            If Strings.Left(sDefault, 1) = """" AndAlso InStr(2, sDefault, """") > 0 Then
+                sArgs = Mid(sDefault, InStr(2, sDefault, """") + 1)
+                sArgs = If(InStr(sArgs, "%1") > 0, Replace(sArgs, "%1", fileName), sArgs & " " & fileName)
+                sDefault = Strings.Left(sDefault, InStr(2, sDefault, """"))
+            End If
 
             ' Strip Quotes...
             sDefault = Replace(sDefault, """", "")
 
             ' Remove IE "-nohome" flag...
-            If InStr(sDefault, "iexplore") Then sDefault = Replace(sDefault, "-nohome", "")
+            If InStr(sDefault, "iexplore") Then sDefault = Replace(sDefault, "-nohome", "") : sArgs = Replace(sArgs, "-nohome", "")
 
             ' Trim trailing spaces...
             sDefault = Trim(sDefault)
 
-            ' The cleaned command text is run as the program and the page address is its only
-            ' argument. If the registry key is absent, "none" is what gets started.
+            ' The cleaned program is run with its arguments. If the registry key or its value is
+            ' absent, "none" is what gets started.
             Dim lPInfo As New ProcessStartInfo(sDefault)
-            lPInfo.Arguments = fileName
+            lPInfo.Arguments = Trim(sArgs)
             Process.Start(lPInfo)
 
         Catch WinEx As Win32Exception When WinEx.ErrorCode = &H80004005

@@ -93,11 +93,11 @@ Partial Class OptionsDialog
         '
         'ofdSelectSource
         '
-        Me.ofdSelectSource.DefaultExt = "*.csv"
+        Me.ofdSelectSource.DefaultExt = "csv"
         Me.ofdSelectSource.FileName = "serverlist.csv"
         Me.ofdSelectSource.Filter = "All Files (*.*)|*.*|Comma Seperated Variables (*.csv)|*.csv|Text Files (*.txt)|*.t" &
     "xt"
-        Me.ofdSelectSource.InitialDirectory = "Application. ExecutablePath"
+        Me.ofdSelectSource.InitialDirectory = Application.StartupPath
         '
         'tabOptions
         '

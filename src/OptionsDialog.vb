@@ -43,7 +43,7 @@ Public Class OptionsDialog
         Dim tmpSource As String = ServerTester.GetSource
         Dim tmpForceRebuild As String = "no"
 
-        tmpTimerInterval = CStr(ServerTester.GetTimerInterval)
+        tmpTimerInterval = "timer_interval=" & Chr(34) & CStr(ServerTester.GetTimerInterval) & Chr(34)
         tmpTimerChoice = CStr(ServerTester.GetTimerChoice)
 
         If txtFilePath.Text <> "" Then
@@ -53,6 +53,8 @@ Public Class OptionsDialog
                 tmpForceRebuild = "yes"
             End If
             tmpSource = "source=" & Chr(34) & txtFilePath.Text & Chr(34)
+        Else
+            tmpSource = "source=" & Chr(34) & tmpSource & Chr(34)
         End If
 
         If txtTimerInterval.Text <> "" Then

@@ -419,9 +419,11 @@ Public Class ServerTester
                         Try
 
                             Dim ping As Ping = New Ping
-                            ' Only an exception, from Send or from reading the reply, marks the
-                            ' row as a problem. The reply's Status is not examined here.
+                            ' An exception, from Send or from reading the reply, marks the row as
+                            ' a problem, and so does a reply whose Status is not Success.
                             Dim pingReply As PingReply = ping.Send(destination.Text)
+                            ping.Dispose()
+                            If pingReply.Status <> IPStatus.Success Then Throw New PingException(pingReply.Status.ToString)
                             ' BUILD ADDRESS COMPUTER ID
                             For Each destinationResult As Control In pnlAddress.Controls
                                 lblAddress = destinationResult.Name
@@ -622,7 +624,7 @@ Public Class ServerTester
             ntiTrayIcon.BalloonTipIcon = ToolTipIcon.Warning
             ntiTrayIcon.ShowBalloonTip(10000)
 
-        ElseIf ntiTrayIcon.Icon.ToString <> My.Resources.red.ToString Then
+        ElseIf ntiTrayIcon.BalloonTipIcon <> ToolTipIcon.Error Then
             ntiTrayIcon.Icon = My.Resources.green
         End If
 

@@ -57,18 +57,28 @@ Public Class DialogTests
                 Assert.Equal(afterOk, File.ReadAllText(ConfigPath))
                 Assert.Equal(20000, main.tmrPing.Interval)
                 Assert.Equal("localhost", main.pnlDestination.Controls(0).Text)
+                Modal(Sub() main.OptionsToolStripMenuItem.PerformClick(),
+                    Sub()
+                        Dim options = Global.VBPing.My.MyProject.Forms.OptionsDialog
+                        options.txtFilePath.Text = ""
+                        options.txtTimerInterval.Text = ""
+                        options.OK_Button.PerformClick()
+                    End Sub)
+                Assert.Equal({"source=""" & ListPath & """", "timer_interval=""20"""}, File.ReadAllLines(ConfigPath).Take(2))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub About_ShowsProductAndVersion_LogoStartsTheRegisteredBrowser()
         Dim outputFolder = Path.GetDirectoryName(New Uri(GetType(DialogTests).Assembly.CodeBase).LocalPath)
-        Dim stub = Path.GetFullPath(Path.Combine(outputFolder, "..", "..", "..", "..", "..", "stubs", "browser"))
+        Dim stub = Path.Combine(outputFolder, "stub browser", "browser")
+        Directory.CreateDirectory(Path.GetDirectoryName(stub))
+        File.Copy(Path.Combine(outputFolder, "..", "..", "..", "..", "..", "stubs", "browser"), stub, True)
         Dim opened = Path.Combine(outputFolder, "opened.txt")
         File.Delete(opened)
         Environment.SetEnvironmentVariable("STUB_BROWSER_LOG", opened)
         Dim previous = Registry.GetValue(BrowserKey, "", Nothing)
-        Registry.SetValue(BrowserKey, "", """" & stub & """")
+        Registry.SetValue(BrowserKey, "", """" & stub & """ ""%1""")
         Try
             Reset("localhost")
             OnForm(
