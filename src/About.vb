@@ -36,10 +36,11 @@ Public NotInheritable Class About
             ' A quoted program path ends at its closing quote, and what follows are its arguments,
             ' where %1 stands for the page. Without %1 the page is added at their end.
             Dim sArgs As String = fileName
-            If Strings.Left(sDefault, 1) = """" AndAlso InStr(2, sDefault, """") > 0 Then
-                sArgs = Mid(sDefault, InStr(2, sDefault, """") + 1)
+            Dim iClosingQuote As Integer = InStr(2, sDefault, """")
+            If Strings.Left(sDefault, 1) = """" AndAlso iClosingQuote > 0 Then
+                sArgs = Mid(sDefault, iClosingQuote + 1)
                 sArgs = If(InStr(sArgs, "%1") > 0, Replace(sArgs, "%1", fileName), sArgs & " " & fileName)
-                sDefault = Strings.Left(sDefault, InStr(2, sDefault, """"))
+                sDefault = Strings.Left(sDefault, iClosingQuote)
             End If
 
             ' Strip Quotes...
