@@ -719,7 +719,7 @@ Public Class ServerTester
         Me.Dispose()
     End Sub
 
-    Private Sub FileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileToolStripMenuItem.Click
+    Private Sub PingToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PingToolStripMenuItem.Click
         Call btnPing_Click(sender, e)
     End Sub
     Private Sub txtDestination1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)

@@ -54,7 +54,7 @@ Public Class ServerTesterTests
                 Assert.Equal("Server no-such-host.invalid did not respond.", main.ntiTrayIcon.BalloonTipText)
                 Assert.Equal("Errors have occured - please check log files.", main.stbArea2.Text)
 
-                main.FileToolStripMenuItem.PerformClick()
+                main.PingToolStripMenuItem.PerformClick()
                 main.btnPing.PerformClick()
                 Assert.Equal("3", bad.Text)
                 Assert.Equal(Drawing.Color.Yellow, bad.BackColor)
