@@ -143,7 +143,7 @@ Public Class ServerTester
                     txtDestination.Text = arrayServers(i)
                 End If
                 txtDestination.Name = "txtDestination" & i
-                AddHandler txtDestination.KeyDown, AddressOf txtDestination1_KeyDown
+                AddHandler txtDestination.KeyDown, AddressOf txtDestination_KeyDown
                 txtDestination.TabIndex = intTabIndex
                 intTabIndex = intTabIndex + 1
 
@@ -722,7 +722,7 @@ Public Class ServerTester
     Private Sub PingToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PingToolStripMenuItem.Click
         Call btnPing_Click(sender, e)
     End Sub
-    Private Sub txtDestination1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtDestination_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             Call btnPing_Click(sender, e)
         End If
