@@ -112,7 +112,7 @@ Public Class ServerTester
         Dim intFormWidth As Integer = 500
         Dim intComputerSpacing As Integer = 22
         Dim intTop As Integer = 8
-        Dim intPingTomeHeight As Integer = 20
+        Dim intRowHeight As Integer = 20
         Dim intCheckBoxLabelHeight As Integer = 2
         Dim intStatusBarHeight As Integer = 24
 
@@ -183,13 +183,13 @@ Public Class ServerTester
                 Me.pnlStatus.Controls.Add(lblStatus)
 
 
-                intTopLocation = intTopLocation + intPingTomeHeight + 4
+                intTopLocation = intTopLocation + intRowHeight + 4
             End If
         Next
 
         ' The height counts every line of the server list, blank ones included. For two servers:
         ' 16 + 24 + 4 + 20 + 2*24 + 75 = 187, and the panel below gets 187 - 115 = 72.
-        intFormHeight = ((intTop * 2) + intStatusBarHeight + (intCheckBoxLabelHeight * 2) + (intPingTomeHeight) + ((UBound(arrayServers) + 1) * (intPingTomeHeight + 4)) + 75)
+        intFormHeight = ((intTop * 2) + intStatusBarHeight + (intCheckBoxLabelHeight * 2) + (intRowHeight) + ((UBound(arrayServers) + 1) * (intRowHeight + 4)) + 75)
 
         ' In a single-line If both statements after the colon are conditional. The height is
         ' capped at 600 to match the form's MaximumSize.
@@ -368,17 +368,9 @@ Public Class ServerTester
 
         ' HOUSEKEEPING
         Dim currentStatus As Integer
-        Dim pingActionResult As String = ""
+        Dim pingFailedServers As String = ""
         Dim pingImageError As String = ""
-        Dim debugResult As String = ""
-        Dim pingSaved As String
-
-        ' CHECKBOX VALIDATION
-        For Each ctrl As Control In Me.Controls
-            If TypeOf ctrl Is CheckBox Then
-                debugResult += ctrl.Name.ToString & ": " & ctrl.GetType.ToString & vbNewLine
-            End If
-        Next
+        Dim pingSeparator As String
 
         '*************************************
         '*********** RUN PING'S **************
@@ -388,12 +380,11 @@ Public Class ServerTester
             ' HOUSEKEEPING
             Dim pingServer As String = destination.Text
             ' These defaults are what a row that is unchecked, or that failed, writes to the log.
-            ' pingStatus holds the round-trip time, not a status.
             Dim pingAddress As String = "0.0.0.0"
-            Dim pingStatus As String = -1
+            Dim pingRoundtripTime As String = -1
             Dim pingResult As Integer = 1
             Dim pingElementName As String
-            Dim pingCounter As String = ""
+            Dim pingProblem As String = ""
             Dim lblAddress As String
             Dim lblRoundtripTime As String
             Dim lblStatus As String
@@ -406,7 +397,7 @@ Public Class ServerTester
             ' CHECKBOX VALIDATION
             pingElementName = destination.Name
             pingElementName = Replace(pingElementName, "txtDestination", "")
-            pingCounter = ""
+            pingProblem = ""
             ' The loop variable is typed CheckBox, so any other kind of control added to
             ' pnlInclude would make the cast fail.
             For Each chkcheck As CheckBox In pnlInclude.Controls
@@ -440,12 +431,12 @@ Public Class ServerTester
                                 lblRoundtripTime = Replace(lblRoundtripTime, "lblRoundtripTime", "")
                                 If lblRoundtripTime = pingElementName Then
                                     destinationResult.Text = pingReply.RoundtripTime
-                                    pingStatus = pingReply.RoundtripTime
+                                    pingRoundtripTime = pingReply.RoundtripTime
                                 End If
                             Next
 
                         Catch ex As Exception
-                            pingCounter = "Problem"
+                            pingProblem = "Problem"
                         End Try
 
                         ' BUILD STATUS
@@ -456,28 +447,27 @@ Public Class ServerTester
                                 ' This throws if the status text has become anything other than an
                                 ' integer.
                                 currentStatus = Convert.ToInt32(destinationResult.Text)
-                                If pingCounter = "Problem" Then
-                                    ' Failed servers build up in pingActionResult as a
+                                If pingProblem = "Problem" Then
+                                    ' Failed servers build up in pingFailedServers as a
                                     ' comma-separated list. Later, the presence of a comma chooses
                                     ' between the singular and plural wording.
-                                    If pingActionResult = "" Then
-                                        pingSaved = ""
+                                    If pingFailedServers = "" Then
+                                        pingSeparator = ""
                                     Else
-                                        pingSaved = ","
+                                        pingSeparator = ","
                                     End If
 
                                     ' The status text is a consecutive-failure counter. Failures
                                     ' one to three turn the row yellow and raise it to 3. The
                                     ' fourth failure in a row finds 3 already, leaves it there,
-                                    ' and turns the row red. A single success at 479 resets it to
-                                    ' 0.
+                                    ' and turns the row red. A single success resets it to 0.
                                     If currentStatus < 3 Then
                                         destinationResult.BackColor = Color.Yellow
                                         destinationResult.ForeColor = Color.Black
                                         currentStatus += 1
                                         destinationResult.Text = currentStatus
                                         pingImageError = "Warning"
-                                        pingActionResult = pingActionResult & pingSaved & destination.Text
+                                        pingFailedServers = pingFailedServers & pingSeparator & destination.Text
                                         ' btnTimed_Click toggles on the button text. Forcing
                                         ' "Stop" makes the first call stop both timers, and
                                         ' "Start" makes the second call start them again. The
@@ -495,7 +485,7 @@ Public Class ServerTester
                                         destinationResult.Text = currentStatus
                                         destinationResult.BackColor = Color.Red
                                         destinationResult.ForeColor = Color.Red
-                                        pingActionResult = pingActionResult & pingSaved & destination.Text
+                                        pingFailedServers = pingFailedServers & pingSeparator & destination.Text
                                         pingImageError = "Error"
 
                                         ' UNCHECK THE BOX UP TOP
@@ -521,12 +511,12 @@ Public Class ServerTester
                                         If GetEmailError() = "yes" Then
 
                                             Dim ServerPlural As String = "Server"
-                                            If InStr(pingActionResult, ",") Then
+                                            If InStr(pingFailedServers, ",") Then
                                                 ServerPlural = "Servers"
                                             End If
 
                                             Dim strSubject As String = ServerPlural & " Down!"
-                                            Dim strMessage As String = "Warning, server(s) " & """" & pingActionResult & """" & " are down!"
+                                            Dim strMessage As String = "Warning, server(s) " & """" & pingFailedServers & """" & " are down!"
 
                                             Call MailUser(strSubject, strMessage, 3)
                                         End If
@@ -587,10 +577,10 @@ Public Class ServerTester
             End Select
 
             ' RECORD THE LOGS
-            Dim purposeString As String = resultText & TimeString & " " & pingServer & " " & pingAddress & " " & pingStatus & " " & strError
+            Dim logLine As String = resultText & TimeString & " " & pingServer & " " & pingAddress & " " & pingRoundtripTime & " " & strError
             My.Computer.FileSystem.WriteAllText( _
                 Application.StartupPath & "\logs\" & pingDate & ".log", _
-                purposeString & vbNewLine, True)
+                logLine & vbNewLine, True)
 
         Next
 
@@ -598,10 +588,10 @@ Public Class ServerTester
         If pingImageError = "Error" Then
             ntiTrayIcon.Icon = My.Resources.red
 
-            If InStr(pingActionResult, ",") = 0 Then
-                ntiTrayIcon.BalloonTipText = "Server " & pingActionResult & " is down!"
+            If InStr(pingFailedServers, ",") = 0 Then
+                ntiTrayIcon.BalloonTipText = "Server " & pingFailedServers & " is down!"
             Else
-                ntiTrayIcon.BalloonTipText = "Servers " & pingActionResult & " are down!"
+                ntiTrayIcon.BalloonTipText = "Servers " & pingFailedServers & " are down!"
             End If
 
             ntiTrayIcon.BalloonTipIcon = ToolTipIcon.Error
@@ -613,10 +603,10 @@ Public Class ServerTester
         ElseIf pingImageError = "Warning" Then
             ntiTrayIcon.Icon = My.Resources.yellow
 
-            If InStr(pingActionResult, ",") = 0 Then
-                ntiTrayIcon.BalloonTipText = "Server " & pingActionResult & " did not respond."
+            If InStr(pingFailedServers, ",") = 0 Then
+                ntiTrayIcon.BalloonTipText = "Server " & pingFailedServers & " did not respond."
             Else
-                ntiTrayIcon.BalloonTipText = "Servers " & pingActionResult & " did not respond."
+                ntiTrayIcon.BalloonTipText = "Servers " & pingFailedServers & " did not respond."
             End If
 
 
