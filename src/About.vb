@@ -31,7 +31,7 @@ Public NotInheritable Class About
         ' click handler.
         Try
             ' Get registry key... to retrieve .htm handler default program
-            Dim sDefault As String = CStr(If(My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\htmlfile\shell\open\command", "", "none"), "none"))
+            Dim sDefault As String = If(My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\htmlfile\shell\open\command", "", "none"), "none")
 
             ' A quoted program path ends at its closing quote, and what follows are its arguments,
             ' where %1 stands for the page. Without %1 the page is added at their end.

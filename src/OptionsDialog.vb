@@ -15,14 +15,14 @@ Public Class OptionsDialog
         Else
             chkEmailError.Checked = True
         End If
-        txtEmailErrorTo.Text = CStr(ServerTester.GetEmailErrorTo)
-        txtSmtpClient.Text = CStr(ServerTester.GetEmailClient)
+        txtEmailErrorTo.Text = ServerTester.GetEmailErrorTo
+        txtSmtpClient.Text = ServerTester.GetEmailClient
 
         ' CInt throws on a stored port that is not numeric. The empty catch leaves the box blank
         ' and lets the rest of the form load.
         Try : txtSmtpPort.Text = CStr(CInt(ServerTester.GetEmailPort)) : Catch ex As Exception : End Try
-        txtEmailFromAddress.Text = CStr(ServerTester.GetEmailFromAddress)
-        txtEmailFromName.Text = CStr(ServerTester.GetEmailFromName)
+        txtEmailFromAddress.Text = ServerTester.GetEmailFromAddress
+        txtEmailFromName.Text = ServerTester.GetEmailFromName
 
     End Sub
 
@@ -43,8 +43,8 @@ Public Class OptionsDialog
         Dim tmpSource As String = ServerTester.GetSource
         Dim tmpForceRebuild As String = "no"
 
-        tmpTimerInterval = "timer_interval=" & Chr(34) & CStr(ServerTester.GetTimerInterval) & Chr(34)
-        tmpTimerChoice = CStr(ServerTester.GetTimerChoice)
+        tmpTimerInterval = "timer_interval=" & Chr(34) & ServerTester.GetTimerInterval & Chr(34)
+        tmpTimerChoice = ServerTester.GetTimerChoice
 
         If txtFilePath.Text <> "" Then
             ' The server panels are rebuilt only when a non-empty path differs from the current
@@ -153,7 +153,7 @@ Public Class OptionsDialog
     ''' unchanged.
     ''' </summary>
     Private Sub ofdSelectSource_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ofdSelectSource.FileOk
-        txtFilePath.Text = ofdSelectSource.FileName.ToString
+        txtFilePath.Text = ofdSelectSource.FileName
     End Sub
 
     Private Sub btnSelectFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectFile.Click

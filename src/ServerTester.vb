@@ -207,13 +207,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(0)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "source=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetSource = strSourceResult
+        GetSource = strSourceVariable
 
     End Function
     ''' <summary>
@@ -249,13 +247,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(2)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "timer_choice=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetTimerChoice = strSourceResult
+        GetTimerChoice = strSourceVariable
 
     End Function
     Public Function GetTimerInterval()
@@ -264,13 +260,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(1)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "timer_interval=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetTimerInterval = strSourceResult
+        GetTimerInterval = strSourceVariable
 
     End Function
     Public Function GetEmailError()
@@ -279,13 +273,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(3)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_error=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailError = strSourceResult
+        GetEmailError = strSourceVariable
 
     End Function
     Public Function GetEmailErrorTo()
@@ -294,13 +286,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(4)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_error_to=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailErrorTo = strSourceResult
+        GetEmailErrorTo = strSourceVariable
 
     End Function
     Public Function GetEmailClient()
@@ -309,13 +299,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(5)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_smtp_client=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailClient = strSourceResult
+        GetEmailClient = strSourceVariable
 
     End Function
     Public Function GetEmailPort()
@@ -324,13 +312,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(6)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_smtp_port=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailPort = strSourceResult
+        GetEmailPort = strSourceVariable
 
     End Function
     Public Function GetEmailFromAddress()
@@ -339,13 +325,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(7)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_from_address=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailFromAddress = strSourceResult
+        GetEmailFromAddress = strSourceVariable
 
     End Function
     Public Function GetEmailFromName()
@@ -354,13 +338,11 @@ Public Class ServerTester
 
         Dim strSourceLine As String = readConfig(8)
         Dim strSourceVariable As String
-        Dim strSourceResult As String
 
         strSourceVariable = Replace(strSourceLine, "email_from_name=", "")
         strSourceVariable = Replace(strSourceVariable, """", "")
 
-        strSourceResult = strSourceVariable
-        GetEmailFromName = strSourceResult
+        GetEmailFromName = strSourceVariable
 
     End Function
 
@@ -626,10 +608,6 @@ Public Class ServerTester
     ''' </summary>
     Private Sub MailUser(ByVal strSubject, ByVal strMessage, ByVal intPriority)
 
-        Dim strClientSubject As String = strSubject
-        Dim strClientMessage As String = strMessage
-        Dim textMessage As String
-        Dim htmlMessage As String
         Dim footer As String
         Dim htmlfooter As String
         Dim htmlbody As String
@@ -647,13 +625,11 @@ Public Class ServerTester
         emailMessage.Sender = New MailAddress(GetEmailFromAddress, GetEmailFromName)
         emailMessage.From = New MailAddress(GetEmailFromAddress, GetEmailFromName)
 
-        emailMessage.Subject = strClientSubject
+        emailMessage.Subject = strSubject
 
         textbody = ""
 
         ' CONFIGURE EMAIL BODY
-        textMessage = strClientMessage
-
         footer = vbCr & "________________________" & vbCr
 
         footer = footer & "Server Tester"
@@ -666,8 +642,6 @@ Public Class ServerTester
              "<body bgcolor='#FFFFFF'><div align='center'><table cellspacing='0' cellpadding='2' border='0' width='600'><tr>" & _
              "<td bgcolor='#CCCCCC' width='600' style='border-style: solid; border-top-width: 1px; border-bottom-width: 1px; border-left-width: 1px; border-right-width: 1px; border-color: #D3D3D3 #808080 #808080 #D3D3D3;'><font size='2' family='Verdana' color='#000080'>"
 
-        htmlMessage = strClientMessage
-
         htmlfooter = "<br />" & "________________________" & "<br />"
 
         htmlfooter = htmlfooter & "Server Tester" & "</font></td>" & _
@@ -677,13 +651,13 @@ Public Class ServerTester
         htmlfooter = Replace(htmlfooter, "--ATSYMBOL--", "%")
 
 
-        textview = AlternateView.CreateAlternateViewFromString(textbody & textMessage & footer, Nothing, System.Net.Mime.MediaTypeNames.Text.Plain)
-        htmlview = AlternateView.CreateAlternateViewFromString(htmlbody & htmlMessage & htmlfooter, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
+        textview = AlternateView.CreateAlternateViewFromString(textbody & strMessage & footer, Nothing, System.Net.Mime.MediaTypeNames.Text.Plain)
+        htmlview = AlternateView.CreateAlternateViewFromString(htmlbody & strMessage & htmlfooter, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
 
         emailMessage.AlternateViews.Add(textview)
         emailMessage.AlternateViews.Add(htmlview)
 
-        Select Case intPriority.ToString
+        Select Case intPriority
             Case 1
                 emailMessage.Priority = MailPriority.Low
             Case 3
