@@ -220,8 +220,7 @@ Public Class ServerTester
     ''' </summary>
     Public Function GetServers()
 
-        Dim readSource() As String = IO.File.ReadAllLines(GetSource)
-        GetServers = readSource
+        GetServers = IO.File.ReadAllLines(GetSource)
 
     End Function
     ''' <summary>
